@@ -10,6 +10,9 @@
     <link href="../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css" rel="stylesheet" type="text/css" />
     <link href="../CSS/jquery.datetimepicker.css" rel="stylesheet" type="text/css" />
     <link href="../CSS/jquery-DT-pagination.css" rel="stylesheet" type="text/css" />
+    <script src="../Scripts/jquery-1.10.2.min.js" type="text/javascript"></script>
+    <script type="text/javascript">var Pt_No = '<%= HttpUtility.HtmlEncode(Request("Pt_No")) %>';</script>
+    <script src="../Scripts/ApacheScoringSystem.js" type="text/javascript"></script>
 </head>
 <body>
     <form id="form1" runat="server">

@@ -346,10 +346,10 @@ Partial Class EMR_ApacheScoringSystem
 
         If selAge.SelectedIndex = 0 Then
             dtAge = objPatientBLL.GetPatientById(Request("Pt_No"), "", "", "", "")
-            If (Not IsDBNull(dtAge(0)("PTN_DAYAGE"))) Then
+            If (Not IsDBNull(dtAge.Rows(0)("PTN_DAYAGE"))) Then
 
 
-                ageInString = CType(dtAge(0)("PTN_DAYAGE"), String)
+                ageInString = CType(dtAge.Rows(0)("PTN_DAYAGE"), String)
 
 
             End If
@@ -387,12 +387,14 @@ Partial Class EMR_ApacheScoringSystem
                             selTempRectal.SelectedIndex = 3
                         ElseIf ageInNumber >= 34 And ageInNumber <= 35.9 Then
                             selTempRectal.SelectedIndex = 4
-                        ElseIf ageInNumber >= 36 And ageInNumber <= 38.9 Then
+                        ElseIf ageInNumber >= 36 And ageInNumber <= 38.4 Then
                             selTempRectal.SelectedIndex = 5
-                        ElseIf ageInNumber >= 39 And ageInNumber <= 40.9 Then
+                        ElseIf ageInNumber >= 38.5 And ageInNumber <= 38.9 Then
                             selTempRectal.SelectedIndex = 6
-                        ElseIf ageInNumber >= 41 Then
+                        ElseIf ageInNumber >= 39 And ageInNumber <= 40.9 Then
                             selTempRectal.SelectedIndex = 7
+                        ElseIf ageInNumber >= 41 Then
+                            selTempRectal.SelectedIndex = 8
                         Else
                             selTempRectal.SelectedIndex = 0
                         End If

@@ -9,6 +9,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Public Class emr_apachescoringsystem_aspx
     Inherits Global.EMR_ApacheScoringSystem
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared initialized As Boolean
 
@@ -525,15 +526,15 @@ Public Class emr_apachescoringsystem_aspx
         parameterContainer.Controls(4).RenderControl(writer)
         parameterContainer.Controls(5).RenderControl(writer)
         parameterContainer.Controls(6).RenderControl(writer)
-        Me.WriteUTF8ResourceString(writer, 0, 10436, True)
+        Me.WriteUTF8ResourceString(writer, 0, 132, True)
         writer.Write(HttpUtility.HtmlEncode(Request("Pt_No")))
-        Me.WriteUTF8ResourceString(writer, 10436, 6663, True)
+        Me.WriteUTF8ResourceString(writer, 132, 97, True)
     End Sub
 
     <DebuggerNonUserCode()>
     Private Function BuildScriptManager1() As ScriptManager
         Dim manager As New ScriptManager()
-        ScriptManager1 = manager
+        MyBase.ScriptManager1 = manager
         manager.ID = "ScriptManager1"
         Return manager
     End Function
@@ -541,7 +542,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnApaKey() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnApaKey = hidden
+        MyBase.hdnApaKey = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnApaKey"
@@ -551,7 +552,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnDoCode() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnDoCode = hidden
+        MyBase.hdnDoCode = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnDoCode"
@@ -561,7 +562,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnPtNo() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnPtNo = hidden
+        MyBase.hdnPtNo = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnPtNo"
@@ -571,7 +572,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnVscSlno() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnVscSlno = hidden
+        MyBase.hdnVscSlno = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnVscSlno"
@@ -581,7 +582,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnBdCode() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnBdCode = hidden
+        MyBase.hdnBdCode = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnBdCode"
@@ -591,7 +592,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnRmCode() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnRmCode = hidden
+        MyBase.hdnRmCode = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnRmCode"
@@ -672,7 +673,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelTempRectal() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selTempRectal = selectControl
+        MyBase.selTempRectal = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selTempRectal"
@@ -747,7 +748,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelMAP() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selMAP = selectControl
+        MyBase.selMAP = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selMAP"
@@ -828,7 +829,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelHeartRate() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selHeartRate = selectControl
+        MyBase.selHeartRate = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selHeartRate"
@@ -910,7 +911,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelRespiratoryRate() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selRespiratoryRate = selectControl
+        MyBase.selRespiratoryRate = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selRespiratoryRate"
@@ -968,7 +969,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelFIO2Morethan05() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        SelFIO2Morethan05 = selectControl
+        MyBase.SelFIO2Morethan05 = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "SelFIO2Morethan05"
@@ -1023,7 +1024,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelFIO2Lessthan05() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        SelFIO2Lessthan05 = selectControl
+        MyBase.SelFIO2Lessthan05 = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "SelFIO2Lessthan05"
@@ -1102,7 +1103,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelSerumHCO3() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selSerumHCO3 = selectControl
+        MyBase.selSerumHCO3 = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selSerumHCO3"
@@ -1121,7 +1122,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildDivArterialpH() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        DivArterialpH = div
+        MyBase.DivArterialpH = div
         div.TemplateControl = Me
         CType(div, IAttributeAccessor).SetAttribute("class", "divScoreCardLabel")
         div.ID = "DivArterialpH"
@@ -1133,7 +1134,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnArterialpH() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnArterialpH = hidden
+        MyBase.hdnArterialpH = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnArterialpH"
@@ -1206,7 +1207,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelArterialpH() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selArterialpH = selectControl
+        MyBase.selArterialpH = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selArterialpH"
@@ -1225,7 +1226,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildDivSerumSodium() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        DivSerumSodium = div
+        MyBase.DivSerumSodium = div
         div.TemplateControl = Me
         CType(div, IAttributeAccessor).SetAttribute("class", "divScoreCardLabel")
         div.ID = "DivSerumSodium"
@@ -1237,7 +1238,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnSerumSodium() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnSerumSodium = hidden
+        MyBase.hdnSerumSodium = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnSerumSodium"
@@ -1318,7 +1319,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelSerumSodium() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selSerumSodium = selectControl
+        MyBase.selSerumSodium = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selSerumSodium"
@@ -1338,7 +1339,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildDivSerumPotassium() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        DivSerumPotassium = div
+        MyBase.DivSerumPotassium = div
         div.TemplateControl = Me
         CType(div, IAttributeAccessor).SetAttribute("class", "divScoreCardLabel")
         div.ID = "DivSerumPotassium"
@@ -1350,7 +1351,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnSerumPotassium() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnSerumPotassium = hidden
+        MyBase.hdnSerumPotassium = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnSerumPotassium"
@@ -1423,7 +1424,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelSerumPotassium() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selSerumPotassium = selectControl
+        MyBase.selSerumPotassium = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selSerumPotassium"
@@ -1442,7 +1443,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildDivHaematocrit() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        DivHaematocrit = div
+        MyBase.DivHaematocrit = div
         div.TemplateControl = Me
         CType(div, IAttributeAccessor).SetAttribute("class", "divScoreCardLabel")
         div.ID = "DivHaematocrit"
@@ -1454,7 +1455,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnHaematocrit() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnHaematocrit = hidden
+        MyBase.hdnHaematocrit = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnHaematocrit"
@@ -1519,7 +1520,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelHaematocrit() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selHaematocrit = selectControl
+        MyBase.selHaematocrit = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selHaematocrit"
@@ -1537,7 +1538,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildDivSerumCreatinineWith() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        DivSerumCreatinineWith = div
+        MyBase.DivSerumCreatinineWith = div
         div.TemplateControl = Me
         CType(div, IAttributeAccessor).SetAttribute("class", "divScoreCardLabel")
         div.ID = "DivSerumCreatinineWith"
@@ -1551,7 +1552,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnSerumCreatinineWith() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnSerumCreatinineWith = hidden
+        MyBase.hdnSerumCreatinineWith = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnSerumCreatinineWith"
@@ -1608,7 +1609,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelSerumCreatinineWIARF() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selSerumCreatinineWIARF = selectControl
+        MyBase.selSerumCreatinineWIARF = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selSerumCreatinineWIARF"
@@ -1625,7 +1626,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildDivSerumCreatinineWithout() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        DivSerumCreatinineWithout = div
+        MyBase.DivSerumCreatinineWithout = div
         div.TemplateControl = Me
         CType(div, IAttributeAccessor).SetAttribute("class", "divScoreCardLabel")
         div.ID = "DivSerumCreatinineWithout"
@@ -1638,7 +1639,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnSerumCreatinineWithOut() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnSerumCreatinineWithOut = hidden
+        MyBase.hdnSerumCreatinineWithOut = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnSerumCreatinineWithOut"
@@ -1695,7 +1696,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelSerumCreatinineWOARF() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selSerumCreatinineWOARF = selectControl
+        MyBase.selSerumCreatinineWOARF = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selSerumCreatinineWOARF"
@@ -1712,7 +1713,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildDivWBC() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        DivWBC = div
+        MyBase.DivWBC = div
         div.TemplateControl = Me
         CType(div, IAttributeAccessor).SetAttribute("class", "divScoreCardLabel")
         div.ID = "DivWBC"
@@ -1724,7 +1725,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildHdnWBC() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnWBC = hidden
+        MyBase.hdnWBC = hidden
         hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnWBC"
@@ -1789,7 +1790,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelWBC() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selWBC = selectControl
+        MyBase.selWBC = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selWBC"
@@ -1918,7 +1919,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelGlasgowComaScore() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        SelGlasgowComaScore = selectControl
+        MyBase.SelGlasgowComaScore = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "SelGlasgowComaScore"
@@ -1990,7 +1991,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelAge() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selAge = selectControl
+        MyBase.selAge = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selAge"
@@ -2038,7 +2039,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildSelChronicOrganInsufficiency() As HtmlSelect
         Dim selectControl As New HtmlSelect()
-        selChronicOrganInsufficiency = selectControl
+        MyBase.selChronicOrganInsufficiency = selectControl
         selectControl.TemplateControl = Me
         CType(selectControl, IAttributeAccessor).SetAttribute("class", "ScoreSelectControlClass")
         selectControl.ID = "selChronicOrganInsufficiency"
@@ -2053,7 +2054,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildTxtTotalApacheScore() As HtmlInputText
         Dim textBox As New HtmlInputText()
-        txtTotalApacheScore = textBox
+        MyBase.txtTotalApacheScore = textBox
         CType(textBox, IAttributeAccessor).SetAttribute("type", "text")
         textBox.ID = "txtTotalApacheScore"
         CType(textBox, IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: right;" & vbCrLf & "                                            color: Black; font-size: x-large;")
@@ -2064,7 +2065,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildTxtPredictedDeathPercent() As HtmlInputText
         Dim textBox As New HtmlInputText()
-        txtPredictedDeathPercent = textBox
+        MyBase.txtPredictedDeathPercent = textBox
         CType(textBox, IAttributeAccessor).SetAttribute("type", "text")
         textBox.ID = "txtPredictedDeathPercent"
         CType(textBox, IAttributeAccessor).SetAttribute("style", "width: 50px; text-align: right;" & vbCrLf & "                                            color: Black; font-size: large;")
@@ -2075,7 +2076,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildBtSave() As HtmlInputButton
         Dim button As New HtmlInputButton()
-        btSave = button
+        MyBase.btSave = button
         CType(button, IAttributeAccessor).SetAttribute("type", "button")
         CType(button, IAttributeAccessor).SetAttribute("accesskey", "s")
         button.ID = "btSave"
@@ -2088,7 +2089,7 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildBtPrint() As HtmlInputButton
         Dim button As New HtmlInputButton()
-        btPrint = button
+        MyBase.btPrint = button
         CType(button, IAttributeAccessor).SetAttribute("type", "button")
         CType(button, IAttributeAccessor).SetAttribute("accesskey", "p")
         button.ID = "btPrint"
@@ -2101,16 +2102,16 @@ Public Class emr_apachescoringsystem_aspx
     <DebuggerNonUserCode()>
     Private Function BuildCalculate() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        calculate = div
+        MyBase.calculate = div
         div.TemplateControl = Me
         div.ID = "calculate"
         CType(div, IAttributeAccessor).SetAttribute("style", "height:145px;overflow:auto;")
         Dim parser As IParserAccessor = div
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(17099, 411, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(229, 50, True))
         parser.AddParsedSubObject(BuildTxtTotalApacheScore())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(17510, 378, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(279, 272, True))
         parser.AddParsedSubObject(BuildTxtPredictedDeathPercent())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(17888, 593, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(551, 261, True))
         parser.AddParsedSubObject(BuildBtSave())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            "))
         parser.AddParsedSubObject(BuildBtPrint())
@@ -2135,19 +2136,19 @@ Public Class emr_apachescoringsystem_aspx
         parser.AddParsedSubObject(BuildHdnBdCode())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
         parser.AddParsedSubObject(BuildHdnRmCode())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(18481, 524, False))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(812, 338, False))
         parser.AddParsedSubObject(BuildSelTempRectal())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(19005, 436, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1150, 340, True))
         parser.AddParsedSubObject(BuildSelMAP())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(19441, 439, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1490, 392, True))
         parser.AddParsedSubObject(BuildSelHeartRate())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(19880, 424, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1882, 330, True))
         parser.AddParsedSubObject(BuildSelRespiratoryRate())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(20304, 724, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2212, 523, True))
         parser.AddParsedSubObject(BuildSelFIO2Morethan05())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(21028, 433, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2735, 431, True))
         parser.AddParsedSubObject(BuildSelFIO2Lessthan05())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(21461, 441, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3166, 354, True))
         parser.AddParsedSubObject(BuildSelSerumHCO3())
         parser.AddParsedSubObject(New LiteralControl(cardStart))
         parser.AddParsedSubObject(BuildDivArterialpH())
@@ -2191,36 +2192,35 @@ Public Class emr_apachescoringsystem_aspx
         parser.AddParsedSubObject(BuildHdnWBC())
         parser.AddParsedSubObject(New LiteralControl(entryStart))
         parser.AddParsedSubObject(BuildSelWBC())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(21902, 698, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3520, 505, True))
         parser.AddParsedSubObject(BuildSelGlasgowComaScore())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(22600, 411, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4025, 319, True))
         parser.AddParsedSubObject(BuildSelAge())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(23011, 511, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4344, 870, True))
         parser.AddParsedSubObject(BuildSelChronicOrganInsufficiency())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(23522, 4240, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5214, 81, True))
         parser.AddParsedSubObject(BuildCalculate())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(27762, 12847, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5295, 80, True))
     End Sub
 
     <DebuggerNonUserCode()>
     Private Function BuildUpdatePanel1() As UpdatePanel
         Dim panel As New UpdatePanel()
-        UpdatePanel1 = panel
+        MyBase.UpdatePanel1 = panel
         panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf BuildUpdatePanelContent))
         panel.ID = "UpdatePanel1"
-        CType(panel, IAttributeAccessor).SetAttribute("style", "width:100%;")
         Return panel
     End Function
 
     <DebuggerNonUserCode()>
     Private Function BuildForm1() As HtmlForm
         Dim form As New HtmlForm()
-        form1 = form
+        MyBase.form1 = form
         form.ID = "form1"
         Dim parser As IParserAccessor = form
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "   " & vbCrLf & "        <div id=""divMessage"" class=""divNormalMessage"" style=""display: none"">" & vbCrLf & "            "))
         parser.AddParsedSubObject(BuildScriptManager1())
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(40609, 284, True))
+        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5375, 35, True))
         parser.AddParsedSubObject(BuildUpdatePanel1())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "    "))
         Return form
