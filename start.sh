@@ -18,7 +18,7 @@ mysql -e "CREATE DATABASE IF NOT EXISTS emr;
     GRANT ALL ON emr.* TO 'emr'@'localhost';"
 mysql emr < src/ApacheScoring.sql
 
-dotnet build src/App.vbproj -nologo -v q
+dotnet build src/App.vbproj -nologo -v q -clp:ErrorsOnly
 
 [ -f "$RUN/nginx.pid" ] && nginx -p "$RUN" -c "$RUN/nginx.conf" -s stop 2>/dev/null || true
 pkill -f "fastcgi-mono-server4.*$FASTCGI_PORT" 2>/dev/null || true
