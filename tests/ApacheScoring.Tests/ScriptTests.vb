@@ -81,10 +81,13 @@ Public Class ScriptTests
     Public Sub SaveWithNothingChosenIsRefused()
         Dim patient = TestSite.AddPatient(30)
         site.Open(patient)
-        site.Choose("selAge", "<=44")
-        site.Driver.FindElement(By.Id("btSave")).Click()
-
-        TestSite.WaitFor(Function() Message() = "Error: Select any one of the options to save", "the error")
+        ' No total, then a total of 0.
+        For Each chooseAge In {False, True}
+            CType(site.Driver, IJavaScriptExecutor).ExecuteScript("$('#divMessage').text('');")
+            If chooseAge Then site.Choose("selAge", "<=44")
+            site.Driver.FindElement(By.Id("btSave")).Click()
+            TestSite.WaitFor(Function() Message() = "Error: Select any one of the options to save", "the error")
+        Next
         Assert.Equal(0L, TestSite.Sql("SELECT COUNT(*) FROM PatientApacheScore WHERE PtNo = @p0", patient.PtNo))
     End Sub
 
