@@ -15,11 +15,6 @@ Public Class PreFillTests
                      ptNo, code, resultA, resultB, daysAgo)
     End Sub
 
-    Private Shared Sub AddVitals(ByVal ipNo As String, ByVal temperature As Decimal, ByVal heartRate As Integer, ByVal respiratoryRate As Integer, ByVal daysAgo As Integer)
-        TestSite.Sql("INSERT INTO Vitals (IpNo, tempertre, HeartPulse, Respr, VitalDate) VALUES (@p0, @p1, @p2, @p3, NOW() - INTERVAL @p4 DAY)",
-                     ipNo, temperature, heartRate, respiratoryRate, daysAgo)
-    End Sub
-
     <Fact>
     Public Sub VisitFillsTheHiddenFields()
         Dim patient = TestSite.AddPatient(30)
@@ -85,8 +80,8 @@ Public Class PreFillTests
     <Fact>
     Public Sub LatestVitalsFillTheVitalCards()
         Dim patient = TestSite.AddPatient(30)
-        AddVitals(patient.IpNo, 35D, 45, 8, 0)
-        AddVitals(patient.IpNo, 37D, 80, 16, 1)
+        TestSite.AddVitals(patient.IpNo, 35D, 45, 8, 0)
+        TestSite.AddVitals(patient.IpNo, 37D, 80, 16, 1)
         site.Open(patient)
 
         Assert.Equal("34-35.9", site.Chosen("selTempRectal"))
@@ -98,7 +93,7 @@ Public Class PreFillTests
     Public Sub SavedScoreWinsOverRecords()
         TestSite.SetSettings(True)
         Dim patient = TestSite.AddPatient(30)
-        AddVitals(patient.IpNo, 37D, 80, 16, 0)
+        TestSite.AddVitals(patient.IpNo, 37D, 80, 16, 0)
         AddLabResult(patient.PtNo, "NA", "140", Nothing, 0)
         TestSite.Sql("INSERT INTO PatientApacheScore (PtNo, Temprature, Mean, SerumSodium, Age, ChronicOrgan, ApacheScore, DeathRate) " &
                      "VALUES (@p0, '>=41', '50-69', '<=110', '>=75', 'and elective postoperative', 18, 29.8)", patient.PtNo)
@@ -132,7 +127,7 @@ Public Class PreFillTests
         TestSite.SetSettings(True)
         Dim patient = TestSite.AddPatient(30)
         If source = "tempertre" Then
-            AddVitals(patient.IpNo, Decimal.Parse(value, Globalization.CultureInfo.InvariantCulture), 80, 16, 0)
+            TestSite.AddVitals(patient.IpNo, Decimal.Parse(value, Globalization.CultureInfo.InvariantCulture), 80, 16, 0)
         Else
             AddLabResult(patient.PtNo, source, value, Nothing, 0)
         End If

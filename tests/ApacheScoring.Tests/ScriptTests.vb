@@ -24,7 +24,7 @@ Public Class ScriptTests
     <Fact>
     Public Sub TotalSumsTheChosenOptions()
         Dim patient = TestSite.AddPatient(60)
-        TestSite.Sql("INSERT INTO Vitals (IpNo, tempertre, HeartPulse, Respr) VALUES (@p0, 38.6, 120, 20)", patient.IpNo)
+        TestSite.AddVitals(patient.IpNo, 38.6D, 120, 20, 0)
         site.Open(patient)
         ' Pre-selected on load: 38.5-38.9 (1), 110-139 (2), 12-24 (0), age 55-64 (3).
         TestSite.WaitFor(Function() site.Value("txtTotalApacheScore") = "6", "the total of the pre-selected cards")

@@ -42,6 +42,12 @@ Public Class TestSite
         Return ("P" & id, "V" & id)
     End Function
 
+    ' Vitals of the visit, taken daysAgo days ago.
+    Public Shared Sub AddVitals(ByVal ipNo As String, ByVal temperature As Decimal, ByVal heartRate As Integer, ByVal respiratoryRate As Integer, ByVal daysAgo As Integer)
+        Sql("INSERT INTO Vitals (IpNo, tempertre, HeartPulse, Respr, VitalDate) VALUES (@p0, @p1, @p2, @p3, NOW() - INTERVAL @p4 DAY)",
+            ipNo, temperature, heartRate, respiratoryRate, daysAgo)
+    End Sub
+
     ' The settings row naming each lab card "<code> test", or none.
     Public Shared Sub SetSettings(ByVal withRow As Boolean)
         Sql("DELETE FROM ApacheSettings")
