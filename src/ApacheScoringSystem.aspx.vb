@@ -192,15 +192,15 @@ Partial Class EMR_ApacheScoringSystem
                 ageInNumber = Convert.ToDouble(result)
                 If ageInNumber < 7.15 Then
                     selArterialpH.SelectedIndex = 1
-                ElseIf ageInNumber >= 7.15 And ageInNumber <= 7.24 Then
+                ElseIf ageInNumber >= 7.15 And ageInNumber < 7.25 Then
                     selArterialpH.SelectedIndex = 2
-                ElseIf ageInNumber >= 7.25 And ageInNumber <= 7.32 Then
+                ElseIf ageInNumber >= 7.25 And ageInNumber < 7.33 Then
                     selArterialpH.SelectedIndex = 3
-                ElseIf ageInNumber >= 7.33 And ageInNumber <= 7.49 Then
+                ElseIf ageInNumber >= 7.33 And ageInNumber < 7.5 Then
                     selArterialpH.SelectedIndex = 4
-                ElseIf ageInNumber >= 7.5 And ageInNumber <= 7.59 Then
+                ElseIf ageInNumber >= 7.5 And ageInNumber < 7.6 Then
                     selArterialpH.SelectedIndex = 5
-                ElseIf ageInNumber >= 7.6 And ageInNumber <= 7.69 Then
+                ElseIf ageInNumber >= 7.6 And ageInNumber < 7.7 Then
                     selArterialpH.SelectedIndex = 6
                 ElseIf ageInNumber >= 7.7 Then
                     selArterialpH.SelectedIndex = 7
@@ -214,19 +214,19 @@ Partial Class EMR_ApacheScoringSystem
             result = GetResultForTest(dtTestResult, hdnSerumSodium.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
                 ageInNumber = Convert.ToDouble(result)
-                If ageInNumber <= 110 Then
+                If ageInNumber < 111 Then
                     selSerumSodium.SelectedIndex = 1
-                ElseIf ageInNumber >= 111 And ageInNumber <= 119 Then
+                ElseIf ageInNumber >= 111 And ageInNumber < 120 Then
                     selSerumSodium.SelectedIndex = 2
-                ElseIf ageInNumber >= 120 And ageInNumber <= 129 Then
+                ElseIf ageInNumber >= 120 And ageInNumber < 130 Then
                     selSerumSodium.SelectedIndex = 3
-                ElseIf ageInNumber >= 130 And ageInNumber <= 149 Then
+                ElseIf ageInNumber >= 130 And ageInNumber < 150 Then
                     selSerumSodium.SelectedIndex = 4
-                ElseIf ageInNumber >= 150 And ageInNumber <= 154 Then
+                ElseIf ageInNumber >= 150 And ageInNumber < 155 Then
                     selSerumSodium.SelectedIndex = 5
-                ElseIf ageInNumber >= 155 And ageInNumber <= 159 Then
+                ElseIf ageInNumber >= 155 And ageInNumber < 160 Then
                     selSerumSodium.SelectedIndex = 6
-                ElseIf ageInNumber >= 160 And ageInNumber <= 179 Then
+                ElseIf ageInNumber >= 160 And ageInNumber < 180 Then
                     selSerumSodium.SelectedIndex = 7
                 ElseIf ageInNumber >= 180 Then
                     selSerumSodium.SelectedIndex = 8
@@ -241,15 +241,15 @@ Partial Class EMR_ApacheScoringSystem
                 ageInNumber = Convert.ToDouble(result)
                 If ageInNumber < 2.5 Then
                     selSerumPotassium.SelectedIndex = 1
-                ElseIf ageInNumber >= 2.5 And ageInNumber <= 2.9 Then
+                ElseIf ageInNumber >= 2.5 And ageInNumber < 3 Then
                     selSerumPotassium.SelectedIndex = 2
-                ElseIf ageInNumber >= 3 And ageInNumber <= 3.4 Then
+                ElseIf ageInNumber >= 3 And ageInNumber < 3.5 Then
                     selSerumPotassium.SelectedIndex = 3
-                ElseIf ageInNumber >= 3.5 And ageInNumber <= 5.4 Then
+                ElseIf ageInNumber >= 3.5 And ageInNumber < 5.5 Then
                     selSerumPotassium.SelectedIndex = 4
-                ElseIf ageInNumber >= 5.5 And ageInNumber <= 5.9 Then
+                ElseIf ageInNumber >= 5.5 And ageInNumber < 6 Then
                     selSerumPotassium.SelectedIndex = 5
-                ElseIf ageInNumber >= 6 And ageInNumber <= 6.9 Then
+                ElseIf ageInNumber >= 6 And ageInNumber < 7 Then
                     selSerumPotassium.SelectedIndex = 6
                 ElseIf ageInNumber >= 7 Then
                     selSerumPotassium.SelectedIndex = 7
@@ -265,13 +265,13 @@ Partial Class EMR_ApacheScoringSystem
                 ageInNumber = Convert.ToDouble(result)
                 If ageInNumber < 20 Then
                     selHaematocrit.SelectedIndex = 1
-                ElseIf ageInNumber >= 20 And ageInNumber <= 29.9 Then
+                ElseIf ageInNumber >= 20 And ageInNumber < 30 Then
                     selHaematocrit.SelectedIndex = 2
-                ElseIf ageInNumber >= 30 And ageInNumber <= 45.9 Then
+                ElseIf ageInNumber >= 30 And ageInNumber < 46 Then
                     selHaematocrit.SelectedIndex = 3
-                ElseIf ageInNumber >= 46 And ageInNumber <= 49.9 Then
+                ElseIf ageInNumber >= 46 And ageInNumber < 50 Then
                     selHaematocrit.SelectedIndex = 4
-                ElseIf ageInNumber >= 50 And ageInNumber <= 59.9 Then
+                ElseIf ageInNumber >= 50 And ageInNumber < 60 Then
                     selHaematocrit.SelectedIndex = 5
                 ElseIf ageInNumber >= 60 Then
                     selHaematocrit.SelectedIndex = 6
@@ -288,11 +288,11 @@ Partial Class EMR_ApacheScoringSystem
                 ageInNumber = Convert.ToDouble(result)
                 If ageInNumber < 54 Then
                     selSerumCreatinineWIARF.SelectedIndex = 1
-                ElseIf ageInNumber >= 54 And ageInNumber <= 129 Then
+                ElseIf ageInNumber >= 54 And ageInNumber < 130 Then
                     selSerumCreatinineWIARF.SelectedIndex = 2
-                ElseIf ageInNumber >= 130 And ageInNumber <= 169 Then
+                ElseIf ageInNumber >= 130 And ageInNumber < 170 Then
                     selSerumCreatinineWIARF.SelectedIndex = 3
-                ElseIf ageInNumber >= 170 And ageInNumber <= 304 Then
+                ElseIf ageInNumber >= 170 And ageInNumber < 305 Then
                     selSerumCreatinineWIARF.SelectedIndex = 4
                 ElseIf ageInNumber >= 305 Then
                     selSerumCreatinineWIARF.SelectedIndex = 5
@@ -308,11 +308,11 @@ Partial Class EMR_ApacheScoringSystem
                 ageInNumber = Convert.ToDouble(result)
                 If ageInNumber < 54 Then
                     selSerumCreatinineWOARF.SelectedIndex = 1
-                ElseIf ageInNumber >= 54 And ageInNumber <= 129 Then
+                ElseIf ageInNumber >= 54 And ageInNumber < 130 Then
                     selSerumCreatinineWOARF.SelectedIndex = 2
-                ElseIf ageInNumber >= 130 And ageInNumber <= 169 Then
+                ElseIf ageInNumber >= 130 And ageInNumber < 170 Then
                     selSerumCreatinineWOARF.SelectedIndex = 3
-                ElseIf ageInNumber >= 170 And ageInNumber <= 304 Then
+                ElseIf ageInNumber >= 170 And ageInNumber < 305 Then
                     selSerumCreatinineWOARF.SelectedIndex = 4
                 ElseIf ageInNumber >= 305 Then
                     selSerumCreatinineWOARF.SelectedIndex = 5
@@ -328,13 +328,13 @@ Partial Class EMR_ApacheScoringSystem
                 ageInNumber = Convert.ToDouble(result)
                 If ageInNumber < 1 Then
                     selWBC.SelectedIndex = 1
-                ElseIf ageInNumber >= 1 And ageInNumber <= 2.9 Then
+                ElseIf ageInNumber >= 1 And ageInNumber < 3 Then
                     selWBC.SelectedIndex = 2
-                ElseIf ageInNumber >= 3 And ageInNumber <= 14.9 Then
+                ElseIf ageInNumber >= 3 And ageInNumber < 15 Then
                     selWBC.SelectedIndex = 3
-                ElseIf ageInNumber >= 15 And ageInNumber <= 19.9 Then
+                ElseIf ageInNumber >= 15 And ageInNumber < 20 Then
                     selWBC.SelectedIndex = 4
-                ElseIf ageInNumber >= 20 And ageInNumber <= 39.9 Then
+                ElseIf ageInNumber >= 20 And ageInNumber < 40 Then
                     selWBC.SelectedIndex = 5
                 ElseIf ageInNumber >= 40 Then
                     selWBC.SelectedIndex = 6
