@@ -88,7 +88,7 @@ Partial Class EMR_ApacheScoringSystem
         Dim objPatientBLL As New PatientBLL
         dtAge = New DataTable
 
-        Dim ageInNumber As Double
+        Dim resultInNumber As Double
 
         Dim ageInString As String = ""
         objApacheIIDto.PtNo = Request.QueryString("Pt_No")
@@ -189,20 +189,20 @@ Partial Class EMR_ApacheScoringSystem
         If selArterialpH.SelectedIndex = 0 Then
             result = GetResultForTest(dtTestResult, hdnArterialpH.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
-                ageInNumber = Convert.ToDouble(result)
-                If ageInNumber < 7.15 Then
+                resultInNumber = Convert.ToDouble(result)
+                If resultInNumber < 7.15 Then
                     selArterialpH.SelectedIndex = 1
-                ElseIf ageInNumber >= 7.15 And ageInNumber < 7.25 Then
+                ElseIf resultInNumber >= 7.15 And resultInNumber < 7.25 Then
                     selArterialpH.SelectedIndex = 2
-                ElseIf ageInNumber >= 7.25 And ageInNumber < 7.33 Then
+                ElseIf resultInNumber >= 7.25 And resultInNumber < 7.33 Then
                     selArterialpH.SelectedIndex = 3
-                ElseIf ageInNumber >= 7.33 And ageInNumber < 7.5 Then
+                ElseIf resultInNumber >= 7.33 And resultInNumber < 7.5 Then
                     selArterialpH.SelectedIndex = 4
-                ElseIf ageInNumber >= 7.5 And ageInNumber < 7.6 Then
+                ElseIf resultInNumber >= 7.5 And resultInNumber < 7.6 Then
                     selArterialpH.SelectedIndex = 5
-                ElseIf ageInNumber >= 7.6 And ageInNumber < 7.7 Then
+                ElseIf resultInNumber >= 7.6 And resultInNumber < 7.7 Then
                     selArterialpH.SelectedIndex = 6
-                ElseIf ageInNumber >= 7.7 Then
+                ElseIf resultInNumber >= 7.7 Then
                     selArterialpH.SelectedIndex = 7
                 Else
                     selArterialpH.SelectedIndex = 0
@@ -213,22 +213,22 @@ Partial Class EMR_ApacheScoringSystem
         If selSerumSodium.SelectedIndex = 0 Then
             result = GetResultForTest(dtTestResult, hdnSerumSodium.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
-                ageInNumber = Convert.ToDouble(result)
-                If ageInNumber < 111 Then
+                resultInNumber = Convert.ToDouble(result)
+                If resultInNumber < 111 Then
                     selSerumSodium.SelectedIndex = 1
-                ElseIf ageInNumber >= 111 And ageInNumber < 120 Then
+                ElseIf resultInNumber >= 111 And resultInNumber < 120 Then
                     selSerumSodium.SelectedIndex = 2
-                ElseIf ageInNumber >= 120 And ageInNumber < 130 Then
+                ElseIf resultInNumber >= 120 And resultInNumber < 130 Then
                     selSerumSodium.SelectedIndex = 3
-                ElseIf ageInNumber >= 130 And ageInNumber < 150 Then
+                ElseIf resultInNumber >= 130 And resultInNumber < 150 Then
                     selSerumSodium.SelectedIndex = 4
-                ElseIf ageInNumber >= 150 And ageInNumber < 155 Then
+                ElseIf resultInNumber >= 150 And resultInNumber < 155 Then
                     selSerumSodium.SelectedIndex = 5
-                ElseIf ageInNumber >= 155 And ageInNumber < 160 Then
+                ElseIf resultInNumber >= 155 And resultInNumber < 160 Then
                     selSerumSodium.SelectedIndex = 6
-                ElseIf ageInNumber >= 160 And ageInNumber < 180 Then
+                ElseIf resultInNumber >= 160 And resultInNumber < 180 Then
                     selSerumSodium.SelectedIndex = 7
-                ElseIf ageInNumber >= 180 Then
+                ElseIf resultInNumber >= 180 Then
                     selSerumSodium.SelectedIndex = 8
                 Else
                     selSerumSodium.SelectedIndex = 0
@@ -238,20 +238,20 @@ Partial Class EMR_ApacheScoringSystem
         If selSerumPotassium.SelectedIndex = 0 Then
             result = GetResultForTest(dtTestResult, hdnSerumPotassium.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
-                ageInNumber = Convert.ToDouble(result)
-                If ageInNumber < 2.5 Then
+                resultInNumber = Convert.ToDouble(result)
+                If resultInNumber < 2.5 Then
                     selSerumPotassium.SelectedIndex = 1
-                ElseIf ageInNumber >= 2.5 And ageInNumber < 3 Then
+                ElseIf resultInNumber >= 2.5 And resultInNumber < 3 Then
                     selSerumPotassium.SelectedIndex = 2
-                ElseIf ageInNumber >= 3 And ageInNumber < 3.5 Then
+                ElseIf resultInNumber >= 3 And resultInNumber < 3.5 Then
                     selSerumPotassium.SelectedIndex = 3
-                ElseIf ageInNumber >= 3.5 And ageInNumber < 5.5 Then
+                ElseIf resultInNumber >= 3.5 And resultInNumber < 5.5 Then
                     selSerumPotassium.SelectedIndex = 4
-                ElseIf ageInNumber >= 5.5 And ageInNumber < 6 Then
+                ElseIf resultInNumber >= 5.5 And resultInNumber < 6 Then
                     selSerumPotassium.SelectedIndex = 5
-                ElseIf ageInNumber >= 6 And ageInNumber < 7 Then
+                ElseIf resultInNumber >= 6 And resultInNumber < 7 Then
                     selSerumPotassium.SelectedIndex = 6
-                ElseIf ageInNumber >= 7 Then
+                ElseIf resultInNumber >= 7 Then
                     selSerumPotassium.SelectedIndex = 7
                 Else
                     selSerumPotassium.SelectedIndex = 0
@@ -262,18 +262,18 @@ Partial Class EMR_ApacheScoringSystem
         If selHaematocrit.SelectedIndex = 0 Then
             result = GetResultForTest(dtTestResult, hdnHaematocrit.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
-                ageInNumber = Convert.ToDouble(result)
-                If ageInNumber < 20 Then
+                resultInNumber = Convert.ToDouble(result)
+                If resultInNumber < 20 Then
                     selHaematocrit.SelectedIndex = 1
-                ElseIf ageInNumber >= 20 And ageInNumber < 30 Then
+                ElseIf resultInNumber >= 20 And resultInNumber < 30 Then
                     selHaematocrit.SelectedIndex = 2
-                ElseIf ageInNumber >= 30 And ageInNumber < 46 Then
+                ElseIf resultInNumber >= 30 And resultInNumber < 46 Then
                     selHaematocrit.SelectedIndex = 3
-                ElseIf ageInNumber >= 46 And ageInNumber < 50 Then
+                ElseIf resultInNumber >= 46 And resultInNumber < 50 Then
                     selHaematocrit.SelectedIndex = 4
-                ElseIf ageInNumber >= 50 And ageInNumber < 60 Then
+                ElseIf resultInNumber >= 50 And resultInNumber < 60 Then
                     selHaematocrit.SelectedIndex = 5
-                ElseIf ageInNumber >= 60 Then
+                ElseIf resultInNumber >= 60 Then
                     selHaematocrit.SelectedIndex = 6
                 Else
                     selHaematocrit.SelectedIndex = 0
@@ -285,16 +285,16 @@ Partial Class EMR_ApacheScoringSystem
         If selSerumCreatinineWIARF.SelectedIndex = 0 Then
             result = GetResultForTest(dtTestResult, hdnSerumCreatinineWith.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
-                ageInNumber = Convert.ToDouble(result)
-                If ageInNumber < 54 Then
+                resultInNumber = Convert.ToDouble(result)
+                If resultInNumber < 54 Then
                     selSerumCreatinineWIARF.SelectedIndex = 1
-                ElseIf ageInNumber >= 54 And ageInNumber < 130 Then
+                ElseIf resultInNumber >= 54 And resultInNumber < 130 Then
                     selSerumCreatinineWIARF.SelectedIndex = 2
-                ElseIf ageInNumber >= 130 And ageInNumber < 170 Then
+                ElseIf resultInNumber >= 130 And resultInNumber < 170 Then
                     selSerumCreatinineWIARF.SelectedIndex = 3
-                ElseIf ageInNumber >= 170 And ageInNumber < 305 Then
+                ElseIf resultInNumber >= 170 And resultInNumber < 305 Then
                     selSerumCreatinineWIARF.SelectedIndex = 4
-                ElseIf ageInNumber >= 305 Then
+                ElseIf resultInNumber >= 305 Then
                     selSerumCreatinineWIARF.SelectedIndex = 5
                 Else
                     selSerumCreatinineWIARF.SelectedIndex = 0
@@ -305,16 +305,16 @@ Partial Class EMR_ApacheScoringSystem
         If selSerumCreatinineWOARF.SelectedIndex = 0 Then
             result = GetResultForTest(dtTestResult, hdnSerumCreatinineWithOut.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
-                ageInNumber = Convert.ToDouble(result)
-                If ageInNumber < 54 Then
+                resultInNumber = Convert.ToDouble(result)
+                If resultInNumber < 54 Then
                     selSerumCreatinineWOARF.SelectedIndex = 1
-                ElseIf ageInNumber >= 54 And ageInNumber < 130 Then
+                ElseIf resultInNumber >= 54 And resultInNumber < 130 Then
                     selSerumCreatinineWOARF.SelectedIndex = 2
-                ElseIf ageInNumber >= 130 And ageInNumber < 170 Then
+                ElseIf resultInNumber >= 130 And resultInNumber < 170 Then
                     selSerumCreatinineWOARF.SelectedIndex = 3
-                ElseIf ageInNumber >= 170 And ageInNumber < 305 Then
+                ElseIf resultInNumber >= 170 And resultInNumber < 305 Then
                     selSerumCreatinineWOARF.SelectedIndex = 4
-                ElseIf ageInNumber >= 305 Then
+                ElseIf resultInNumber >= 305 Then
                     selSerumCreatinineWOARF.SelectedIndex = 5
                 Else
                     selSerumCreatinineWOARF.SelectedIndex = 0
@@ -325,18 +325,18 @@ Partial Class EMR_ApacheScoringSystem
         If selWBC.SelectedIndex = 0 Then
             result = GetResultForTest(dtTestResult, hdnWBC.Value)
             If (Not (String.IsNullOrEmpty(result))) Then
-                ageInNumber = Convert.ToDouble(result)
-                If ageInNumber < 1 Then
+                resultInNumber = Convert.ToDouble(result)
+                If resultInNumber < 1 Then
                     selWBC.SelectedIndex = 1
-                ElseIf ageInNumber >= 1 And ageInNumber < 3 Then
+                ElseIf resultInNumber >= 1 And resultInNumber < 3 Then
                     selWBC.SelectedIndex = 2
-                ElseIf ageInNumber >= 3 And ageInNumber < 15 Then
+                ElseIf resultInNumber >= 3 And resultInNumber < 15 Then
                     selWBC.SelectedIndex = 3
-                ElseIf ageInNumber >= 15 And ageInNumber < 20 Then
+                ElseIf resultInNumber >= 15 And resultInNumber < 20 Then
                     selWBC.SelectedIndex = 4
-                ElseIf ageInNumber >= 20 And ageInNumber < 40 Then
+                ElseIf resultInNumber >= 20 And resultInNumber < 40 Then
                     selWBC.SelectedIndex = 5
-                ElseIf ageInNumber >= 40 Then
+                ElseIf resultInNumber >= 40 Then
                     selWBC.SelectedIndex = 6
                 Else
                     selWBC.SelectedIndex = 0
@@ -378,22 +378,22 @@ Partial Class EMR_ApacheScoringSystem
                 If Not IsDBNull(dtVitals.Rows(0)("tempertre")) Then
                     result = CType(dtVitals.Rows(0)("tempertre"), String)
                     If (Not (String.IsNullOrEmpty(result))) Then
-                        ageInNumber = Convert.ToDouble(result)
-                        If ageInNumber <= 29.9 Then
+                        resultInNumber = Convert.ToDouble(result)
+                        If resultInNumber <= 29.9 Then
                             selTempRectal.SelectedIndex = 1
-                        ElseIf ageInNumber >= 30 And ageInNumber <= 31.9 Then
+                        ElseIf resultInNumber >= 30 And resultInNumber <= 31.9 Then
                             selTempRectal.SelectedIndex = 2
-                        ElseIf ageInNumber >= 32 And ageInNumber <= 33.9 Then
+                        ElseIf resultInNumber >= 32 And resultInNumber <= 33.9 Then
                             selTempRectal.SelectedIndex = 3
-                        ElseIf ageInNumber >= 34 And ageInNumber <= 35.9 Then
+                        ElseIf resultInNumber >= 34 And resultInNumber <= 35.9 Then
                             selTempRectal.SelectedIndex = 4
-                        ElseIf ageInNumber >= 36 And ageInNumber <= 38.4 Then
+                        ElseIf resultInNumber >= 36 And resultInNumber <= 38.4 Then
                             selTempRectal.SelectedIndex = 5
-                        ElseIf ageInNumber >= 38.5 And ageInNumber <= 38.9 Then
+                        ElseIf resultInNumber >= 38.5 And resultInNumber <= 38.9 Then
                             selTempRectal.SelectedIndex = 6
-                        ElseIf ageInNumber >= 39 And ageInNumber <= 40.9 Then
+                        ElseIf resultInNumber >= 39 And resultInNumber <= 40.9 Then
                             selTempRectal.SelectedIndex = 7
-                        ElseIf ageInNumber >= 41 Then
+                        ElseIf resultInNumber >= 41 Then
                             selTempRectal.SelectedIndex = 8
                         Else
                             selTempRectal.SelectedIndex = 0
@@ -408,20 +408,20 @@ Partial Class EMR_ApacheScoringSystem
                 If (Not IsDBNull(dtVitals.Rows(0)("HeartPulse"))) Then
                     result = CType(dtVitals.Rows(0)("HeartPulse"), String)
                     If (Not (String.IsNullOrEmpty(result))) Then
-                        ageInNumber = Convert.ToDouble(result)
-                        If ageInNumber <= 39 Then
+                        resultInNumber = Convert.ToDouble(result)
+                        If resultInNumber <= 39 Then
                             selHeartRate.SelectedIndex = 1
-                        ElseIf ageInNumber >= 40 And ageInNumber <= 54 Then
+                        ElseIf resultInNumber >= 40 And resultInNumber <= 54 Then
                             selHeartRate.SelectedIndex = 2
-                        ElseIf ageInNumber >= 55 And ageInNumber <= 69 Then
+                        ElseIf resultInNumber >= 55 And resultInNumber <= 69 Then
                             selHeartRate.SelectedIndex = 3
-                        ElseIf ageInNumber >= 70 And ageInNumber <= 109 Then
+                        ElseIf resultInNumber >= 70 And resultInNumber <= 109 Then
                             selHeartRate.SelectedIndex = 4
-                        ElseIf ageInNumber >= 110 And ageInNumber <= 139 Then
+                        ElseIf resultInNumber >= 110 And resultInNumber <= 139 Then
                             selHeartRate.SelectedIndex = 5
-                        ElseIf ageInNumber >= 140 And ageInNumber <= 179 Then
+                        ElseIf resultInNumber >= 140 And resultInNumber <= 179 Then
                             selHeartRate.SelectedIndex = 6
-                        ElseIf ageInNumber >= 180 Then
+                        ElseIf resultInNumber >= 180 Then
                             selHeartRate.SelectedIndex = 7
                         Else
                             selHeartRate.SelectedIndex = 0
@@ -436,20 +436,20 @@ Partial Class EMR_ApacheScoringSystem
                 If (Not IsDBNull(dtVitals.Rows(0)("Respr"))) Then
                     result = CType(dtVitals.Rows(0)("Respr"), String)
                     If (Not (String.IsNullOrEmpty(result))) Then
-                        ageInNumber = Convert.ToDouble(result)
-                        If ageInNumber <= 5 Then
+                        resultInNumber = Convert.ToDouble(result)
+                        If resultInNumber <= 5 Then
                             selRespiratoryRate.SelectedIndex = 1
-                        ElseIf ageInNumber >= 6 And ageInNumber <= 9 Then
+                        ElseIf resultInNumber >= 6 And resultInNumber <= 9 Then
                             selRespiratoryRate.SelectedIndex = 2
-                        ElseIf ageInNumber >= 10 And ageInNumber <= 11 Then
+                        ElseIf resultInNumber >= 10 And resultInNumber <= 11 Then
                             selRespiratoryRate.SelectedIndex = 3
-                        ElseIf ageInNumber >= 12 And ageInNumber <= 24 Then
+                        ElseIf resultInNumber >= 12 And resultInNumber <= 24 Then
                             selRespiratoryRate.SelectedIndex = 4
-                        ElseIf ageInNumber >= 25 And ageInNumber <= 34 Then
+                        ElseIf resultInNumber >= 25 And resultInNumber <= 34 Then
                             selRespiratoryRate.SelectedIndex = 5
-                        ElseIf ageInNumber >= 35 And ageInNumber <= 49 Then
+                        ElseIf resultInNumber >= 35 And resultInNumber <= 49 Then
                             selRespiratoryRate.SelectedIndex = 6
-                        ElseIf ageInNumber >= 50 Then
+                        ElseIf resultInNumber >= 50 Then
                             selRespiratoryRate.SelectedIndex = 7
                         Else
                             selRespiratoryRate.SelectedIndex = 0
