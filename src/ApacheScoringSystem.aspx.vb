@@ -83,7 +83,7 @@ Partial Class EMR_ApacheScoringSystem
         Dim age As Short
         Dim objApacheIIBLL As New ApacheIIBLL()
         Dim objApacheIIDto As New ApacheIIDto
-        Dim dtPatApachetSCOreInfo As DataTable
+        Dim dtPatApacheScoreInfo As DataTable
         Dim dtAge As DataTable
         Dim objPatientBLL As New PatientBLL
         dtAge = New DataTable
@@ -93,95 +93,95 @@ Partial Class EMR_ApacheScoringSystem
         Dim ageInString As String = ""
         objApacheIIDto.PtNo = Request.QueryString("Pt_No")
 
-        dtPatApachetSCOreInfo = New DataTable
-        dtPatApachetSCOreInfo = objApacheIIBLL.GetPatientApacheScore(objApacheIIDto)
+        dtPatApacheScoreInfo = New DataTable
+        dtPatApacheScoreInfo = objApacheIIBLL.GetPatientApacheScore(objApacheIIDto)
         Dim dtTestResult As New DataTable
         dtTestResult = objApacheIIBLL.GetDtTestResult(Request("Pt_No"))
 
-        If dtPatApachetSCOreInfo.Rows.Count > 0 Then
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("ApaKey")) Then
-                hdnApaKey.Value = dtPatApachetSCOreInfo.Rows(0)("ApaKey")
+        If dtPatApacheScoreInfo.Rows.Count > 0 Then
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("ApaKey")) Then
+                hdnApaKey.Value = dtPatApacheScoreInfo.Rows(0)("ApaKey")
             End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("VscSlno")) Then
-                hdnVscSlno.Value = dtPatApachetSCOreInfo.Rows(0)("VscSlno")
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("VscSlno")) Then
+                hdnVscSlno.Value = dtPatApacheScoreInfo.Rows(0)("VscSlno")
             End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("DoCode")) Then
-                hdnDoCode.Value = dtPatApachetSCOreInfo.Rows(0)("DoCode")
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("DoCode")) Then
+                hdnDoCode.Value = dtPatApacheScoreInfo.Rows(0)("DoCode")
             End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("RmSlno")) Then
-                hdnRmCode.Value = dtPatApachetSCOreInfo.Rows(0)("RmSlno")
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("RmSlno")) Then
+                hdnRmCode.Value = dtPatApacheScoreInfo.Rows(0)("RmSlno")
             End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("BdCode")) Then
-                hdnBdCode.Value = dtPatApachetSCOreInfo.Rows(0)("BdCode")
-            End If
-
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Temprature")) Then
-                selTempRectal.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Temprature")).Selected = True
-            End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Mean")) Then
-                selMAP.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Mean").ToString().Replace(" ", "")).Selected = True
-            End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("HeartRate")) Then
-                selHeartRate.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("HeartRate").ToString().Replace(" ", "")).Selected = True
-            End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("RespitoryRate")) Then
-                selRespiratoryRate.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("RespitoryRate").ToString().Replace(" ", "")).Selected = True
-            End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Fio2")) Then
-                SelFIO2Morethan05.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Fio2").ToString().Replace(" ", "")).Selected = True
-            End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Fio2PaO2")) Then
-                SelFIO2Lessthan05.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Fio2PaO2").ToString().Replace(" ", "")).Selected = True
-            End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Abgs")) Then
-                selSerumHCO3.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Abgs").ToString().Replace(" ", "")).Selected = True
-            End If
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("ArtrtialPh")) Then
-                selArterialpH.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("ArtrtialPh").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("BdCode")) Then
+                hdnBdCode.Value = dtPatApacheScoreInfo.Rows(0)("BdCode")
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("SerumSodium")) Then
-                selSerumSodium.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("SerumSodium").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Temprature")) Then
+                selTempRectal.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Temprature")).Selected = True
+            End If
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Mean")) Then
+                selMAP.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Mean").ToString().Replace(" ", "")).Selected = True
+            End If
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("HeartRate")) Then
+                selHeartRate.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("HeartRate").ToString().Replace(" ", "")).Selected = True
+            End If
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("RespitoryRate")) Then
+                selRespiratoryRate.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("RespitoryRate").ToString().Replace(" ", "")).Selected = True
+            End If
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Fio2")) Then
+                SelFIO2Morethan05.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Fio2").ToString().Replace(" ", "")).Selected = True
+            End If
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Fio2PaO2")) Then
+                SelFIO2Lessthan05.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Fio2PaO2").ToString().Replace(" ", "")).Selected = True
+            End If
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Abgs")) Then
+                selSerumHCO3.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Abgs").ToString().Replace(" ", "")).Selected = True
+            End If
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("ArtrtialPh")) Then
+                selArterialpH.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("ArtrtialPh").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("SerumPottasium")) Then
-                selSerumPotassium.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("SerumPottasium").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("SerumSodium")) Then
+                selSerumSodium.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("SerumSodium").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Haematocrit")) Then
-                selHaematocrit.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Haematocrit").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("SerumPottasium")) Then
+                selSerumPotassium.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("SerumPottasium").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("SerumCreatWith")) Then
-                selSerumCreatinineWIARF.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("SerumCreatWith").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Haematocrit")) Then
+                selHaematocrit.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Haematocrit").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("SerumCreateWithout")) Then
-                selSerumCreatinineWOARF.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("SerumCreateWithout").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("SerumCreatWith")) Then
+                selSerumCreatinineWIARF.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("SerumCreatWith").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Wbc")) Then
-                selWBC.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Wbc").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("SerumCreateWithout")) Then
+                selSerumCreatinineWOARF.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("SerumCreateWithout").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Glasgow")) Then
-                SelGlasgowComaScore.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Glasgow").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Wbc")) Then
+                selWBC.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Wbc").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("Age")) Then
-                selAge.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("Age").ToString().Replace(" ", "")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Glasgow")) Then
+                SelGlasgowComaScore.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Glasgow").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("ChronicOrgan")) Then
-                selChronicOrganInsufficiency.Items.FindByText(dtPatApachetSCOreInfo.Rows(0)("ChronicOrgan")).Selected = True
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("Age")) Then
+                selAge.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("Age").ToString().Replace(" ", "")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("ApacheScore")) Then
-                txtTotalApacheScore.Value = Math.Round(Convert.ToDouble(dtPatApachetSCOreInfo.Rows(0)("ApacheScore")), 0)
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("ChronicOrgan")) Then
+                selChronicOrganInsufficiency.Items.FindByText(dtPatApacheScoreInfo.Rows(0)("ChronicOrgan")).Selected = True
             End If
 
-            If Not IsDBNull(dtPatApachetSCOreInfo.Rows(0)("DeathRate")) Then
-                txtPredictedDeathPercent.Value = Math.Round(Convert.ToDouble(dtPatApachetSCOreInfo.Rows(0)("DeathRate").ToString().Replace(" ", "")), 2)
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("ApacheScore")) Then
+                txtTotalApacheScore.Value = Math.Round(Convert.ToDouble(dtPatApacheScoreInfo.Rows(0)("ApacheScore")), 0)
+            End If
+
+            If Not IsDBNull(dtPatApacheScoreInfo.Rows(0)("DeathRate")) Then
+                txtPredictedDeathPercent.Value = Math.Round(Convert.ToDouble(dtPatApacheScoreInfo.Rows(0)("DeathRate").ToString().Replace(" ", "")), 2)
             End If
         End If
 
