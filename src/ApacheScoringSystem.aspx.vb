@@ -617,14 +617,12 @@ Partial Class EMR_ApacheScoringSystem
 
     <WebMethod()>
     Public Shared Function CalcPersentage(ByVal txtScore As String) As String
-        Dim num, num1 As Double
-        Dim num2 As Double = 0.0
-        num1 = -3.517 + Val(txtScore) * 0.146
-        num = 2.718
-        num2 = Math.Pow(num, num1) / (1 + Math.Pow(num, num1)) * 100
-        num2 = Format(num2, "0.0")
-        Dim str As String = num2 & "%"
-        Return str
+        Dim euler, logit, deathRate As Double
+        logit = -3.517 + Val(txtScore) * 0.146
+        euler = 2.718
+        deathRate = Math.Pow(euler, logit) / (1 + Math.Pow(euler, logit)) * 100
+        deathRate = Format(deathRate, "0.0")
+        Return deathRate & "%"
 
     End Function
 
