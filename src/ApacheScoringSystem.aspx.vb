@@ -25,7 +25,6 @@ Partial Class EMR_ApacheScoringSystem
     End Sub
     Private Sub ChangeLabelFromSettingAndAddResultTableValue()
         Dim objSetting As New SettingsBLL()
-        Dim objApacheIIBLL As New ApacheIIBLL()
         Dim dtSetting As New DataTable
         dtSetting = objSetting.GetApacheSettings("")
 
